@@ -1,0 +1,4 @@
+Partial Public Class Template_H0302KG
+    Inherits GrapeCity.Win.MultiRow.Template
+
+End Class
