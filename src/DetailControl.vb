@@ -622,7 +622,7 @@ Public Class DetailControl
             Me._data.Main.intLABELNO = Me.TagNo
             Me.ShowData()
         Else
-            For Each str In glstLayOut
+            For Each str As String In glstLayOut
                 ' Only a positive code that matches an entry of glstLayOut is accepted. Entries
                 ' are trimmed and read with Val, so " 12 " matches 12.
                 If 0 < Me.TagNo AndAlso Me.TagNo = CInt(Val(Trim(str))) Then
@@ -850,4 +850,19 @@ Public Class DetailControl
 #End Region
 
 
+End Class
+
+Public Class FooterMessageEventArgs
+    Inherits EventArgs
+    Private _message As String
+
+    Public ReadOnly Property Message As String
+        Get
+            Return _message
+        End Get
+    End Property
+
+    Public Sub New(message As String)
+        _message = message
+    End Sub
 End Class

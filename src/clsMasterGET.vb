@@ -6,8 +6,7 @@ Public Enum MasterGetType
     TagNo
 End Enum
 
-<Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
-Public Class SizePatternControl
+Partial Public Class SizePatternControl
     Inherits UserControl
 
     ''' <summary>
@@ -23,4 +22,24 @@ Public Class SizePatternControl
             End If
         Next
     End Function
+End Class
+
+''' <summary>
+''' ReturnCode starts at -1, meaning nothing was chosen; the handler sets it to the chosen code.
+''' </summary>
+Public Class MasterGetEventArgs
+    Inherits EventArgs
+    Private _type As MasterGetType
+
+    Public ReadOnly Property Type As MasterGetType
+        Get
+            Return _type
+        End Get
+    End Property
+
+    Public Property ReturnCode As Long = -1
+
+    Public Sub New(type As MasterGetType)
+        _type = type
+    End Sub
 End Class

@@ -2,7 +2,6 @@ Partial Public Class frmH0302KG
     Inherits System.Windows.Forms.Form
 
     'ADD 2012.11.02 START
-    Private Property DataSource As DataTable
     'ADD 2012.11.02 END
 
     Private Sub cboTanto_DropDown(sender As Object, e As EventArgs) Handles cboTanto.DropDown

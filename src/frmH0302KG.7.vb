@@ -461,7 +461,7 @@ Partial Public Class frmH0302KG
     ''' <param name="objHacyDenp"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Private Function fncCheck同一発注日(ByVal objHacyDenp As ClsHACY) As Boolean
+    Private Function fncCheck同一発注日(ByVal objHacyDenp As clsHACY.ClsHACY) As Boolean
         fncCheck同一発注日 = False
 
         Dim intHACY_M_CNT As Integer = objHacyDenp.mintM_Raed_Max
