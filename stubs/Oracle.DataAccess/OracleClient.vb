@@ -175,11 +175,24 @@ Public Class OracleDataAdapter
         mcmd = cmd
     End Sub
 
+    ''' <summary>Adds the rows read to the table (columns made from the reader when the table has none).</summary>
     Public Function Fill(ByVal dtb As DataTable) As Integer
+        Dim intCount As Integer = 0
         Using dr = mcmd.ExecuteReader()
-            Dim intBefore As Integer = dtb.Rows.Count
-            dtb.Load(dr.Reader)
-            Return dtb.Rows.Count - intBefore
+            If dtb.Columns.Count = 0 Then
+                For intI As Integer = 0 To dr.Reader.FieldCount - 1
+                    dtb.Columns.Add(dr.Reader.GetName(intI), dr.Reader.GetFieldType(intI))
+                Next
+            End If
+            Do While dr.Read()
+                Dim row = dtb.NewRow()
+                For intI As Integer = 0 To dr.Reader.FieldCount - 1
+                    row(dr.Reader.GetName(intI)) = dr.Reader.GetValue(intI)
+                Next
+                dtb.Rows.Add(row)
+                intCount += 1
+            Loop
         End Using
+        Return intCount
     End Function
 End Class
