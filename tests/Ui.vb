@@ -13,7 +13,8 @@ Imports H0302KG
 Public Class Ui
     Implements IDisposable
 
-    Public Const TestDb As String = "H0302KG_TEST"
+    ''' <summary>The test database: H0302KG_TEST, or the name in H0302KG_TEST_DB.</summary>
+    Public Shared ReadOnly TestDb As String = If(Environment.GetEnvironmentVariable("H0302KG_TEST_DB"), "H0302KG_TEST")
     ''' <summary>Every message box text shown, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>Answers for the next message boxes; without one, OK or Yes.</summary>
