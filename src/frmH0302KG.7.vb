@@ -163,7 +163,7 @@ Partial Public Class frmH0302KG
 
         If mobjDENP_Get.gblnOutFlag = True Then
             With mobjDENP_Get
-                cboKUBUN.SelectedIndex = .gintOut区分 - 1
+                cboKUBUN.SelectedIndex = If(.gintOut区分 > 2, .gintOut区分 - 9, .gintOut区分 - 1)
                 Me.txtTenpo.Text = .gintOut店舗.ToString
                 Me.txtSiire.Text = .gintOut仕入先.ToString
                 ' In new mode the chosen slip is an order: its number goes to the order number

@@ -174,6 +174,7 @@ Public Module modH0302KG
             gobjSName.mcnnMate = gobjCommDB.mcnnMate
             gFrmMs_Get.mcnnMate = gobjCommDB.mcnnMate
             gFrmSizePatern.mcnnMate = gobjCommDB.mcnnMate
+            gFrmSizePatern.mintKaisya = gintIni会社
 
             Dim cmd As New OracleCommand("select * from SETTEI where KAISYA = :KAISYA", gobjCommDB.mcnnMate)
             cmd.Parameters.Add("KAISYA", gintIni会社)
