@@ -359,7 +359,8 @@ Partial Public Class frmH0302KG
 
     Private Sub DetailControl1_Validating(sender As Object, e As CancelEventArgs) Handles DetailControl1.Validating
         ' 削除モードでは、新規行を追加させない
-        If genmMode = 処理Mode.削除 Then
+        ' Nor before the detail table exists: Mono validates every child control when the form closes.
+        If genmMode = 処理Mode.削除 OrElse DataSource Is Nothing Then
             Return
         End If
         ' A fresh blank row is prepared whenever the control is empty or holds a row already in

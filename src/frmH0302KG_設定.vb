@@ -13,7 +13,7 @@ Public Class frmH0302KG_設定
 
     Public Sub New()
         Me.Text = "画面設定"
-        Me.StartPosition = FormStartPosition.CenterParent
+        Me.StartPosition = FormStartPosition.CenterScreen
         Me.ClientSize = New Size(780, 430)
         Me.MaximizeBox = False
         Me.MinimizeBox = False

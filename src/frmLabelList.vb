@@ -9,7 +9,7 @@ Public Class frmLabelList
 
     Public Sub New()
         Me.Text = "ラベル一覧"
-        Me.StartPosition = FormStartPosition.CenterParent
+        Me.StartPosition = FormStartPosition.CenterScreen
         Me.ClientSize = New Size(300, 320)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
