@@ -123,7 +123,7 @@ Public Module modH0302KG
     Public gintSyohnTenpoLock As Integer
     Public gbln商品ﾏｽﾀｰ全店作成 As Boolean
     Public gbln数量少数桁 As Boolean
-    Public gblnUse As Boolean
+    Public gblnUse As Boolean = True          '原価計の表示（運用設定を読むまでは表示）
 
     '仕入先・伝票の作業値
     Public gintTAXKUBN As Integer
