@@ -8,8 +8,8 @@ Partial Public Class frmH0302KG
     Private Function fncToMeisaiFromObjSITZ(objSITZ As clsSITZ.ClsSITZ, dt As DataTable) As Integer
         Dim vrLine As Integer = 0
         ' Element 0 of mudtM is an empty placeholder, so data starts at index 1. Lines sharing a
-        ' stored size pattern become one grid row with up to ten size slots.
-        For Each grp In objSITZ.mudtM.Skip(1).GroupBy(Function(x) x.intSIZEPAT)
+        ' slip line number (MGYO) become one grid row with up to ten size slots.
+        For Each grp In objSITZ.mudtM.Skip(1).GroupBy(Function(x) x.intMGyo)
 
             Dim mrs = New DetailModel
             Dim row = grp.First
