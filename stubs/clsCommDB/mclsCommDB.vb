@@ -37,7 +37,7 @@ Public Class mclsCommDB
     Private ReadOnly mstrFolder As String =
         Path.GetDirectoryName(GetType(mclsCommDB).Assembly.Location)
 
-    Public ReadOnly Property SettingsFile As String
+    Private ReadOnly Property SettingsFile As String
         Get
             Return Path.Combine(mstrFolder, "INI", "COMMON.xml")
         End Get
