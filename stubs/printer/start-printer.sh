@@ -10,10 +10,10 @@ if ! cmp -s "$DIR/fonts.conf" /etc/fonts/local.conf; then
     fc-cache -f >/dev/null
 fi
 
-if ! lpstat -r >/dev/null 2>&1; then
+if ! lpstat -r 2>/dev/null | grep -q "scheduler is running"; then
     service cups start >/dev/null 2>&1 || cupsd
     for _ in $(seq 1 30); do
-        lpstat -r >/dev/null 2>&1 && break
+        lpstat -r 2>/dev/null | grep -q "scheduler is running" && break
         sleep 1
     done
 fi
