@@ -1,3 +1,4 @@
+Imports System.IO
 Imports H0302KG
 
 ''' <summary>J2-J5: a new purchase slip: header, detail lines, grid, save with F12.</summary>
@@ -145,12 +146,17 @@ Public Class J02J05NewSlipTests
             Dim orderChoices = CountOrderChoices(ui)
 
             ' Line 1: an item of the product table. It is also on an open order, so the order choice opens
-            ' first; closing it without a pick falls back to the product. The cost is retail x rate 60%.
+            ' first; closing it without a pick falls back to the product, with no error logged. The cost is
+            ' retail x rate 60%, and the department fills the name.
+            Dim logErrors = Function() Directory.CreateDirectory(Path.Combine(Ui.Folder, "LOG")).GetFiles.Sum(
+                                Function(f) File.ReadLines(f.FullName).Count(Function(line) line.Contains(" ERR ")))
+            Dim errorsBefore = logErrors()
             ui.Type(D(ui, "txtHinban"), "TS-1001")
             Assert.Equal(1, orderChoices())
-            Assert.Equal({"1", "Tシャツ 白", "1", "白", "2,500", "2,750", "1,500"},
+            Assert.Equal({"1", "メンズ衣料", "1", "白", "2,500", "2,750", "1,500"},
                          {D(ui, "txtBumon").Text, D(ui, "txtBumonNm").Text, D(ui, "txtCOLONo").Text,
                           D(ui, "txtColorNm").Text, D(ui, "txtUkin").Text, D(ui, "txtUkins").Text, D(ui, "txtDkin").Text})
+            Assert.Equal(errorsBefore, logErrors())
             ui.Type(D(ui, "txtBumon"), "1")
             ui.Type(D(ui, "txtSize"), "1")
             Assert.Equal("M", CType(ui.C(Of Control)("SizeControl2").Controls("txtNm"), TextBox).Text)

@@ -96,13 +96,13 @@ Public Class J07J08ChangeDeleteTests
             Assert.Equal(37, listNo)
             Assert.Equal(1, listRows)
 
-            ' Header, one grid row per slip line with product name, sizes and label number, and the totals.
+            ' Header, one grid row per slip line with its saved name (the department's, for a product), sizes and label number, and the totals.
             Assert.Equal("1", T(ui, "txtDenp").Text)
             Assert.Equal("1", T(ui, "txtSiire").Text)
             Assert.Equal("ヤマダブランド", ui.C(Of Label)("lblBlandNM").Text)
             Assert.False(T(ui, "txtSiire").Enabled)
             Assert.Equal(2, Grid(ui).Rows.Count)
-            Assert.Equal("Tシャツ 白", Cell(ui, 0, "BUMON_NM"))
+            Assert.Equal("メンズ衣料", Cell(ui, 0, "BUMON_NM"))
             Assert.Equal("2|3|0", Cell(ui, 0, "LabelCell3") & "|" & Cell(ui, 0, "LabelCell5") & "|" & Cell(ui, 0, "LabelCell7"))
             Assert.Equal("1", Cell(ui, 0, "TAG"))
             Assert.Equal("XX-1", Cell(ui, 1, "HINBAN"))
@@ -118,7 +118,8 @@ Public Class J07J08ChangeDeleteTests
             Ui.Pump(100)
             ui.Press(12)
             Assert.Equal("　変更登録処理　を実行してもいよろしいですか？　", ui.Messages.Single)
-            Assert.Equal("5.00", Ui.Scalar("select KOSU from SITZ_M where SEQ = 1 and GYO = 2"))
+            ' The product's line keeps the tax-included cost of the rate 60% cost 1,500 (not the product's 1,320).
+            Assert.Equal("5.00 1650.00", Ui.Scalar("select concat_ws(' ', KOSU, DKINS) from SITZ_M where SEQ = 1 and GYO = 2"))
             Assert.Equal("11.00", Ui.Scalar("select TKOSU from SITZ_T where SEQ = 1"))
             Assert.Equal("5.00", Ui.Scalar("select KOSU from TAG where SEQ = 1 and GYO = 2"))
         End Using

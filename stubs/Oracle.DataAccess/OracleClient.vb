@@ -137,10 +137,23 @@ End Class
 Public Class OracleDataReader
     Implements IDisposable
 
-    Private ReadOnly mdr As MySqlDataReader
+    ''' <summary>The whole result, read when the reader is made: the connection is free again at once, as Oracle lets a
+    ''' second command run while a reader is open.</summary>
+    Friend ReadOnly Table As New DataTable
+    Private ReadOnly mdr As DataTableReader
 
     Friend Sub New(ByVal dr As MySqlDataReader)
-        mdr = dr
+        Using dr
+            For intI As Integer = 0 To dr.FieldCount - 1
+                Table.Columns.Add(dr.GetName(intI), dr.GetFieldType(intI))
+            Next
+            Do While dr.Read()
+                Dim objValues(dr.FieldCount - 1) As Object
+                dr.GetValues(objValues)
+                Table.Rows.Add(objValues)
+            Loop
+        End Using
+        mdr = Table.CreateDataReader()
     End Sub
 
     Public Function Read() As Boolean
@@ -150,12 +163,6 @@ Public Class OracleDataReader
     Default Public ReadOnly Property Item(ByVal strName As String) As Object
         Get
             Return mdr(strName)
-        End Get
-    End Property
-
-    Friend ReadOnly Property Reader As MySqlDataReader
-        Get
-            Return mdr
         End Get
     End Property
 
@@ -177,22 +184,20 @@ Public Class OracleDataAdapter
 
     ''' <summary>Adds the rows read to the table (columns made from the reader when the table has none).</summary>
     Public Function Fill(ByVal dtb As DataTable) As Integer
-        Dim intCount As Integer = 0
         Using dr = mcmd.ExecuteReader()
             If dtb.Columns.Count = 0 Then
-                For intI As Integer = 0 To dr.Reader.FieldCount - 1
-                    dtb.Columns.Add(dr.Reader.GetName(intI), dr.Reader.GetFieldType(intI))
+                For Each col As DataColumn In dr.Table.Columns
+                    dtb.Columns.Add(col.ColumnName, col.DataType)
                 Next
             End If
-            Do While dr.Read()
+            For Each src As DataRow In dr.Table.Rows
                 Dim row = dtb.NewRow()
-                For intI As Integer = 0 To dr.Reader.FieldCount - 1
-                    row(dr.Reader.GetName(intI)) = dr.Reader.GetValue(intI)
+                For Each col As DataColumn In dr.Table.Columns
+                    row(col.ColumnName) = src(col)
                 Next
                 dtb.Rows.Add(row)
-                intCount += 1
-            Loop
+            Next
+            Return dr.Table.Rows.Count
         End Using
-        Return intCount
     End Function
 End Class
