@@ -303,6 +303,7 @@ Public Class DetailControl
             ' it as well.
             Me.txtTeika.TabStop = False
             Me.txtTeika.ReadOnly = True
+            Me.Teika = .Main.decTEIKA
             Me.Dkin = .Main.decDKINN
             Me.Ukin = .Main.decUKIN
             Me.Ukins = .Main.decUKINS

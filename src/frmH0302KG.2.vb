@@ -193,9 +193,10 @@ Partial Public Class frmH0302KG
             lblTenpoNM.Text = fncGetNM_MyTable(gdtbTENPO, gintIni処理店舗)
             cboTenpo.Enabled = False
             lblTenpoCD.Enabled = False
+        Else
+            txtTenpo.Text = gintIni店舗.ToString
+            lblTenpoNM.Text = fncGetNM_MyTable(gdtbTENPO, gintIni店舗)
         End If
-        txtTenpo.Text = gintIni店舗.ToString
-        lblTenpoNM.Text = fncGetNM_MyTable(gdtbTENPO, gintIni店舗)
         If gdec掛率 <> 0 Then
             txt掛率.Text = gdec掛率.ToString("#0.00")
         End If

@@ -469,9 +469,9 @@ Partial Public Class frmH0302KG
                             mctrlKey(intI).Text = ""
                             lblTenpoNM.Text = ""
 
+                            mctrlKey(intI).Text = gintIni店舗.ToString
+                            lblTenpoNM.Text = fncGetNM_MyTable(gdtbTENPO, gintIni店舗)
                         End If
-                        mctrlKey(intI).Text = gintIni店舗.ToString
-                        lblTenpoNM.Text = fncGetNM_MyTable(gdtbTENPO, gintIni店舗)
                     Case 6
                         mctrlKey(intI).Text = gudt項目(intI).strNewSet
                         lblSiireNM.Text = ""
@@ -652,7 +652,7 @@ Partial Public Class frmH0302KG
         If lbl.Name <> "lblSiireNM" And
            lblSiireNM.BackColor = Color.Red Then Return False
 
-        If lbl.Name <> "lblTyouaiNM" And
+        If lbl.Name <> "lblBlandNM" And
            lblBlandNM.BackColor = Color.Red Then Return False
 
         Return True

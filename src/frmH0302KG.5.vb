@@ -188,6 +188,7 @@ Partial Public Class frmH0302KG
                         If dlg.ShowDialog() = DialogResult.OK Then
                             選んだデータ = dlg.SelectedData
                         End If
+                        dlg.Dispose()
 
                         ' If the dialog is cancelled, processing falls through to the ordinary
                         ' item lookup below.
@@ -376,9 +377,8 @@ Partial Public Class frmH0302KG
         Dim decTmp As Decimal
         Dim dlgRes As DialogResult
 
-        ' The rate text is a percentage, so 60 gives 0.6. CDec throws on blank or non-numeric
-        ' text.
-        decD掛 = CDec(txt掛率.Text) / 100
+        ' The rate text is a percentage, so 60 gives 0.6. Blank or non-numeric text counts as 0.
+        decD掛 = fncCheck_CDec(txt掛率.Text) / 100
         '日付取得
         intDATE = fncCheck_CInt(txtSDate.Text)
 
@@ -437,7 +437,7 @@ Partial Public Class frmH0302KG
         Dim dlgRes As DialogResult
         Dim decTmp As Decimal
 
-        decD掛 = CDec(txt掛率.Text) / 100
+        decD掛 = fncCheck_CDec(txt掛率.Text) / 100
         '日付取得
         intDATE = fncCheck_CInt(txtSDate.Text)
 

@@ -368,10 +368,10 @@ Partial Public Class frmH0302KG
                 gobjHACY.mudtKey.intSIIRE = udtM.intHSiire
                 ' The order link is kept only when the order line is found and its first line
                 ' carries the same product code. Otherwise intHDenp is cleared.
-                If gobjHACY.FncHACYU_DATA_Get(udtM.intHGyo) = True AndAlso 0 < gobjHACY.mintM_Raed_Max AndAlso gobjHACY.mudtM(1).lngJAN = udtM.lngJAN Then
+                If gobjHACY.FncHACYU_DATA_Get(udtM.intHGyo) = True AndAlso 0 < gobjHACY.mintM_Raed_Max AndAlso gobjHACY.mudtM(1).lngJAN = msub.lngJAN Then
                     '修正 or 削除 
                     If udtM.intchkDelete = 1 Or genmMode = 処理Mode.削除 Then
-                        udtM.intHSIKosu = udtM.intHSIKosu - intHourishiireKosu
+                        udtM.intHSIKosu = gobjHACY.mudtM(1).decSIKOSU - intHourishiireKosu
                     Else
                         ' Swaps this slip's earlier quantity for the new one. For example, an
                         ' order total of 8 with 3 from this slip, now 5, gives 8 - 3 + 5 = 10.
@@ -488,9 +488,8 @@ Partial Public Class frmH0302KG
         '外税対応
         Dim intDATE As Integer
 
-        ' The rate text must be numeric. It is converted before the Try, so a failure is neither
-        ' logged nor returned as -1. A rate of 60 gives 0.6.
-        decKAKE = CDec(txt掛率.Text) / 100
+        ' Blank or non-numeric rate text counts as 0. A rate of 60 gives 0.6.
+        decKAKE = fncCheck_CDec(txt掛率.Text) / 100
         intDATE = fncCheck_CInt(txtSDate.Text)
 
         strSQL = " select "
@@ -570,6 +569,7 @@ Partial Public Class frmH0302KG
             If dr IsNot Nothing Then
                 dr.Close()
             End If
+            cmdCheck.Dispose()
         End Try
 
     End Function

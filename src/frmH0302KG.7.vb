@@ -413,6 +413,9 @@ Partial Public Class frmH0302KG
 
         If fncGetSiireInfo(gobjHACY.mudtKey.intSIIRE) = False Then
             strMSG = "仕入先情報 なし"
+            MessageBox.Show(strMSG, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Me.lblSiireNM.Text = "未登録"
+            Me.lblSiireNM.BackColor = Color.Red
         End If
 
         With Me

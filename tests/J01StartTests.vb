@@ -23,6 +23,17 @@ Public Class J01StartTests
     End Sub
 
     <Fact>
+    Public Sub Start_WithProcessingStore_ShowsThatStoreLocked_AlsoAfterF3()
+        Using ui As New Ui(Sub(s) s.Xml処理店舗 = "2")
+            Dim tenpo = ui.C(Of NnsTextBox.NnsTextBox)("txtTenpo")
+            Assert.Equal({"2", "駅前店"}, {tenpo.Text, ui.C(Of Label)("lblTenpoNM").Text})
+            Assert.False(tenpo.Enabled)
+            ui.Press(3)
+            Assert.Equal({"2", "駅前店"}, {tenpo.Text, ui.C(Of Label)("lblTenpoNM").Text})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Start_WithoutDatabase_ShowsTheErrorAndCloses()
         Using ui As New Ui(Sub(s) s.XmlDB_PORT = "3399")
             Ui.Pump(Function() ui.Form.IsDisposed OrElse Not ui.Form.Visible)

@@ -213,6 +213,24 @@ Public Class J02J05NewSlipTests
     End Sub
 
     <Fact>
+    Public Sub Detail_ListPriceShownAndKept_BlankRateCountsAsZero()
+        Using ui As New Ui
+            ui.Type(T(ui, "txt掛率"), "")
+            Header(ui, "1", "1")
+            CountOrderChoices(ui)
+            ' The product's list price shows in its read-only box and stays when the box is left.
+            ui.Type(D(ui, "txtHinban"), "TS-1001")
+            ui.Type(D(ui, "txtTeika"), D(ui, "txtTeika").Text)
+            Assert.Equal("2,500", D(ui, "txtTeika").Text)
+            ' No rate: the product's cost stays, and a new retail price gives cost 0.
+            Assert.Equal("1,200", D(ui, "txtDkin").Text)
+            ui.Type(D(ui, "txtUkin"), "3000")
+            ui.Type(D(ui, "txtUkins"), "3300")
+            Assert.Equal({"3,000", "3,300", "0"}, {D(ui, "txtUkin").Text, D(ui, "txtUkins").Text, D(ui, "txtDkin").Text})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Totals_SupplierTaxedOnTheSlip_AddTaxToTheGrandTotal()
         Using ui As New Ui
             ' Supplier 3 takes tax on the slip total: 10% of the cost total, rounded down.
