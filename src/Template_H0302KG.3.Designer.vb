@@ -1,4 +1,0 @@
-Partial Public Class Template_H0302KG
-    Inherits GrapeCity.Win.MultiRow.Template
-
-End Class
