@@ -219,7 +219,7 @@ Partial Public Class frmH0302KG
         If txtGoukei.ReadOnly Then
         Else
             If e.KeyCode = Keys.Enter Then
-                CntFP.cntsubFP_Focus(12)
+                CntFP.cntsubFP_Focus(F12_実行)
             End If
         End If
     End Sub
@@ -475,19 +475,19 @@ Partial Public Class frmH0302KG
             .txtH_Denp.Tag = KeyCtrl.発注伝番
 
             '項目移動用コントロール（ＩＮＤＥＸ名参照用）
-            mctrlKey(2) = .cboKUBUN                '●
-            mctrlKey(3) = .chkItaku                '●
-            mctrlKey(4) = .chkPrint                '●
-            mctrlKey(5) = .txtTenpo                '●
-            mctrlKey(6) = .txtSiire                '●
-            mctrlKey(7) = .txtBland                '●
-            mctrlKey(8) = .txtBiko                 '●
-            mctrlKey(9) = .txtTanto                '●
-            mctrlKey(10) = .txt掛率                '●
-            mctrlKey(11) = .txtSDate               '●
-            mctrlKey(12) = .txtDDate               '●
-            mctrlKey(13) = .txtDenp                '●
-            mctrlKey(14) = .txtH_Denp              '●
+            mctrlKey(KeyCtrl.区分) = .cboKUBUN                '●
+            mctrlKey(KeyCtrl.委託仕入) = .chkItaku                '●
+            mctrlKey(KeyCtrl.伝票印刷) = .chkPrint                '●
+            mctrlKey(KeyCtrl.店舗) = .txtTenpo                '●
+            mctrlKey(KeyCtrl.仕入先) = .txtSiire                '●
+            mctrlKey(KeyCtrl.ブランド) = .txtBland                '●
+            mctrlKey(KeyCtrl.備考) = .txtBiko                 '●
+            mctrlKey(KeyCtrl.担当者) = .txtTanto                '●
+            mctrlKey(KeyCtrl.掛率) = .txt掛率                '●
+            mctrlKey(KeyCtrl.処理日付) = .txtSDate               '●
+            mctrlKey(KeyCtrl.伝票日付) = .txtDDate               '●
+            mctrlKey(KeyCtrl.伝票番号) = .txtDenp                '●
+            mctrlKey(KeyCtrl.発注伝番) = .txtH_Denp              '●
         End With
     End Sub
 
@@ -505,73 +505,73 @@ Partial Public Class frmH0302KG
 
             '機能(F1...,F12...)'初期名称
             .mcntFPintF_FUNC(0) = True
-            .mcntFPintF_FUNC(1) = True
-            .mcntFPstrL_NAME(1) = "F1"
-            .mcntFPstrB_NAME(1) = "終了"
-            .mcntFPcolBColor(1) = Color.LightCoral
-            .mcntFPcolFColor(1) = Color.Black
+            .mcntFPintF_FUNC(F1_終了) = True
+            .mcntFPstrL_NAME(F1_終了) = "F1"
+            .mcntFPstrB_NAME(F1_終了) = "終了"
+            .mcntFPcolBColor(F1_終了) = Color.LightCoral
+            .mcntFPcolFColor(F1_終了) = Color.Black
             '機能(F1...,F12...)'初期名称
-            .mcntFPintF_FUNC(3) = False
-            .mcntFPstrL_NAME(3) = "F3"
-            .mcntFPstrB_NAME(3) = "中止"
-            .mcntFPcolBColor(3) = Color.LightPink
-            .mcntFPcolFColor(3) = Color.Red
+            .mcntFPintF_FUNC(F3_初期化) = False
+            .mcntFPstrL_NAME(F3_初期化) = "F3"
+            .mcntFPstrB_NAME(F3_初期化) = "中止"
+            .mcntFPcolBColor(F3_初期化) = Color.LightPink
+            .mcntFPcolFColor(F3_初期化) = Color.Red
             '機能(F1...,F12...)'初期名称
-            .mcntFPintF_FUNC(5) = False
-            .mcntFPstrL_NAME(5) = "F5"
-            .mcntFPstrB_NAME(5) = ""
-            .mcntFPcolBColor(5) = gcolBフリー
-            .mcntFPcolFColor(5) = gcolFフリー
+            .mcntFPintF_FUNC(F5_直前) = False
+            .mcntFPstrL_NAME(F5_直前) = "F5"
+            .mcntFPstrB_NAME(F5_直前) = ""
+            .mcntFPcolBColor(F5_直前) = gcolBフリー
+            .mcntFPcolFColor(F5_直前) = gcolFフリー
             '機能(F1...,F12...)'初期名称
-            .mcntFPintF_FUNC(6) = False
-            .mcntFPstrL_NAME(6) = "F6"
-            .mcntFPstrB_NAME(6) = "新規"
-            .mcntFPcolBColor(6) = gcolB新規
-            .mcntFPcolFColor(6) = gcolF新規
+            .mcntFPintF_FUNC(F6_クリア) = False
+            .mcntFPstrL_NAME(F6_クリア) = "F6"
+            .mcntFPstrB_NAME(F6_クリア) = "新規"
+            .mcntFPcolBColor(F6_クリア) = gcolB新規
+            .mcntFPcolFColor(F6_クリア) = gcolF新規
             '機能(F1...,F12...)'初期名称
-            .mcntFPintF_FUNC(7) = False
-            .mcntFPstrL_NAME(7) = "F7"
-            .mcntFPstrB_NAME(7) = "変更"
-            .mcntFPcolBColor(7) = gcolB変更
-            .mcntFPcolFColor(7) = gcolF変更
+            .mcntFPintF_FUNC(F7_変更) = False
+            .mcntFPstrL_NAME(F7_変更) = "F7"
+            .mcntFPstrB_NAME(F7_変更) = "変更"
+            .mcntFPcolBColor(F7_変更) = gcolB変更
+            .mcntFPcolFColor(F7_変更) = gcolF変更
             '機能(F1...,F12...)'初期名称
-            .mcntFPintF_FUNC(8) = False
-            .mcntFPstrL_NAME(8) = "F8"
-            .mcntFPstrB_NAME(8) = "削除"
-            .mcntFPcolBColor(8) = gcolB削除
-            .mcntFPcolFColor(8) = gcolF削除
+            .mcntFPintF_FUNC(F8_削除) = False
+            .mcntFPstrL_NAME(F8_削除) = "F8"
+            .mcntFPstrB_NAME(F8_削除) = "削除"
+            .mcntFPcolBColor(F8_削除) = gcolB削除
+            .mcntFPcolFColor(F8_削除) = gcolF削除
             '機能(F1...,F12...)'初期名称
-            .mcntFPintF_FUNC(9) = False
-            .mcntFPstrL_NAME(9) = "F9"
-            .mcntFPstrB_NAME(9) = "印刷"
-            .mcntFPcolBColor(9) = gcolB印字
-            .mcntFPcolFColor(9) = gcolF印字
+            .mcntFPintF_FUNC(F9_印刷) = False
+            .mcntFPstrL_NAME(F9_印刷) = "F9"
+            .mcntFPstrB_NAME(F9_印刷) = "印刷"
+            .mcntFPcolBColor(F9_印刷) = gcolB印字
+            .mcntFPcolFColor(F9_印刷) = gcolF印字
             '機能(F1...,F12...)'初期名称
-            .mcntFPintF_FUNC(11) = False
-            .mcntFPstrL_NAME(11) = "F11"
-            .mcntFPstrB_NAME(11) = "検索"
-            .mcntFPcolBColor(11) = Color.LightGray
-            .mcntFPcolFColor(11) = Color.Black
+            .mcntFPintF_FUNC(F11_検索) = False
+            .mcntFPstrL_NAME(F11_検索) = "F11"
+            .mcntFPstrB_NAME(F11_検索) = "検索"
+            .mcntFPcolBColor(F11_検索) = Color.LightGray
+            .mcntFPcolFColor(F11_検索) = Color.Black
             '機能(F1...,F12...)'初期名称
-            .mcntFPintF_FUNC(12) = False
-            .mcntFPstrL_NAME(12) = "F12"
-            .mcntFPstrB_NAME(12) = "実行"
-            .mcntFPcolBColor(12) = Color.WhiteSmoke
-            .mcntFPcolFColor(12) = Color.DarkGreen
+            .mcntFPintF_FUNC(F12_実行) = False
+            .mcntFPstrL_NAME(F12_実行) = "F12"
+            .mcntFPstrB_NAME(F12_実行) = "実行"
+            .mcntFPcolBColor(F12_実行) = Color.WhiteSmoke
+            .mcntFPcolFColor(F12_実行) = Color.DarkGreen
             '機能(F1...,F12...)'初期名称
-            .mcntFPintF_FUNC(13) = True
+            .mcntFPintF_FUNC(F13_送信) = True
             ' Slots 13 and 17 carry the labels F1 and F5 again, which is the slot number minus 12.
-            .mcntFPstrL_NAME(13) = "F1 "
-            .mcntFPstrB_NAME(13) = "担当者"
-            .mcntFPcolBColor(13) = Color.LightGray
-            .mcntFPcolFColor(13) = Color.Black
+            .mcntFPstrL_NAME(F13_送信) = "F1 "
+            .mcntFPstrB_NAME(F13_送信) = "担当者"
+            .mcntFPcolBColor(F13_送信) = Color.LightGray
+            .mcntFPcolFColor(F13_送信) = Color.Black
 
             '機能(F1...,F12...)'初期名称
-            .mcntFPintF_FUNC(17) = True
-            .mcntFPstrL_NAME(17) = "F5 "
-            .mcntFPstrB_NAME(17) = "設定"
-            .mcntFPcolBColor(17) = Color.LightGray
-            .mcntFPcolFColor(17) = Color.Black
+            .mcntFPintF_FUNC(F17_設定) = True
+            .mcntFPstrL_NAME(F17_設定) = "F5 "
+            .mcntFPstrB_NAME(F17_設定) = "設定"
+            .mcntFPcolBColor(F17_設定) = Color.LightGray
+            .mcntFPcolFColor(F17_設定) = Color.Black
 
             For i = 1 To 24
                 blnFkeyUse(i) = .mcntFPintF_FUNC(i)
@@ -631,55 +631,55 @@ Partial Public Class frmH0302KG
         'コントロール名,Tab順位,入力制御,入力必須チェック,最小値,最大値,使用禁止文字,Key-F4(Z0040MSTに設定ありの場合使用可)
         '区分
         aryData = Split(mXml画面定義.Xml区分, ",")
-        Call sub各項目定義変換処理(aryData, 2)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.区分)
 
         '委託仕入
         aryData = Split(mXml画面定義.Xml委託仕入, ",")
-        Call sub各項目定義変換処理(aryData, 3)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.委託仕入)
 
         '伝票印刷
         aryData = Split(mXml画面定義.Xml伝票印刷, ",")
-        Call sub各項目定義変換処理(aryData, 4)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.伝票印刷)
 
         '店舗番号
         aryData = Split(mXml画面定義.Xml店舗, ",")
-        Call sub各項目定義変換処理(aryData, 5)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.店舗)
 
         '仕入先番号
         aryData = Split(mXml画面定義.Xml仕入先, ",")
-        Call sub各項目定義変換処理(aryData, 6)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.仕入先)
 
         'ブランド
         aryData = Split(mXml画面定義.Xmlブランド, ",")
-        Call sub各項目定義変換処理(aryData, 7)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.ブランド)
 
         '備考
         aryData = Split(mXml画面定義.Xml備考, ",")
-        Call sub各項目定義変換処理(aryData, 8)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.備考)
 
         '担当者
         aryData = Split(mXml画面定義.Xml担当者, ",")
-        Call sub各項目定義変換処理(aryData, 9)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.担当者)
 
         '掛率
         aryData = Split(mXml画面定義.Xml掛率, ",")
-        Call sub各項目定義変換処理(aryData, 10)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.掛率)
 
         '処理日付
         aryData = Split(mXml画面定義.Xml処理日付, ",")
-        Call sub各項目定義変換処理(aryData, 11)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.処理日付)
 
         '伝票日付
         aryData = Split(mXml画面定義.Xml伝票日付, ",")
-        Call sub各項目定義変換処理(aryData, 12)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.伝票日付)
 
         '伝票番号
         aryData = Split(mXml画面定義.Xml伝票番号, ",")
-        Call sub各項目定義変換処理(aryData, 13)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.伝票番号)
 
         '発注伝票番号
         aryData = Split(mXml画面定義.Xml発注伝番, ",")
-        Call sub各項目定義変換処理(aryData, 14)
+        Call sub各項目定義変換処理(aryData, KeyCtrl.発注伝番)
 
     End Sub
 

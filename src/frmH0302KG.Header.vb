@@ -7,21 +7,21 @@ Partial Public Class frmH0302KG
 
     Private Sub sub画面項目セット処理()
 
-        subSet画面項目属性(2, lbl区分, cboKUBUN)
-        subSet画面項目属性(3, Nothing, chkItaku)
-        subSet画面項目属性(4, Nothing, chkPrint)
-        subSet画面項目属性(5, lblTenpoCD, txtTenpo, lblTenpoNM)
+        subSet画面項目属性(KeyCtrl.区分, lbl区分, cboKUBUN)
+        subSet画面項目属性(KeyCtrl.委託仕入, Nothing, chkItaku)
+        subSet画面項目属性(KeyCtrl.伝票印刷, Nothing, chkPrint)
+        subSet画面項目属性(KeyCtrl.店舗, lblTenpoCD, txtTenpo, lblTenpoNM)
 
-        subSet画面項目属性(6, lblSiireCD, txtSiire, lblSiireNM)
-        subSet画面項目属性(7, lblBlandCD, txtBland, lblBlandNM)
-        subSet画面項目属性(8, lblBiko, txtBiko)
-        subSet画面項目属性(9, lblTantoCD, txtTanto, lblTantoNM)
-        subSet画面項目属性(10, lbl掛率, txt掛率)
-        subSet画面項目属性(11, lblSDate, txtSDate)
-        subSet画面項目属性(12, lblDDate, txtDDate)
-        subSet画面項目属性(13, lblDenp, txtDenp)
+        subSet画面項目属性(KeyCtrl.仕入先, lblSiireCD, txtSiire, lblSiireNM)
+        subSet画面項目属性(KeyCtrl.ブランド, lblBlandCD, txtBland, lblBlandNM)
+        subSet画面項目属性(KeyCtrl.備考, lblBiko, txtBiko)
+        subSet画面項目属性(KeyCtrl.担当者, lblTantoCD, txtTanto, lblTantoNM)
+        subSet画面項目属性(KeyCtrl.掛率, lbl掛率, txt掛率)
+        subSet画面項目属性(KeyCtrl.処理日付, lblSDate, txtSDate)
+        subSet画面項目属性(KeyCtrl.伝票日付, lblDDate, txtDDate)
+        subSet画面項目属性(KeyCtrl.伝票番号, lblDenp, txtDenp)
 
-        subSet画面項目属性(14, lblH_Denp, txtH_Denp)
+        subSet画面項目属性(KeyCtrl.発注伝番, lblH_Denp, txtH_Denp)
 
     End Sub
 
@@ -59,7 +59,7 @@ Partial Public Class frmH0302KG
                 lblコメント.Visible = True
             End If
             ' Only the supplier item also shows the tax-included label next to the supplier name.
-            If intI = 6 Then
+            If intI = KeyCtrl.仕入先 Then
                 lblSOUGAKU.Visible = True
             End If
         End With
@@ -447,20 +447,20 @@ Partial Public Class frmH0302KG
 
         ' The cancel flag is raised once for each item that gets a value, so the validation
         ' handlers stay silent while defaults are written.
-        For intI As Integer = 2 To 14
+        For intI As Integer = KeyCtrl.区分 To KeyCtrl.発注伝番
             ' An item is filled when its own init flag is set, or for every item when
             ' initialisation is forced.
             If gudt項目(intI).intInit > 0 Or bln初期化 Then
                 mblnChk_Cancel = True
                 Select Case intI
-                    Case 2
+                    Case KeyCtrl.区分
                         cboKUBUN.SelectedIndex = CInt(gudt項目(intI).strNewSet)
-                    Case 3
+                    Case KeyCtrl.委託仕入
                         ' A checkbox can start checked only while it is visible.
                         chkItaku.Checked = CBool(gudt項目(intI).strNewSet) And chkItaku.Visible
-                    Case 4
+                    Case KeyCtrl.伝票印刷
                         chkPrint.Checked = CBool(gudt項目(intI).strNewSet) And chkPrint.Visible
-                    Case 5
+                    Case KeyCtrl.店舗
                         If gintIni処理店舗 <> 99999 Then
                             mctrlKey(intI).Text = gintIni処理店舗.ToString
                             lblTenpoNM.Text = fncGetNM_MyTable(gdtbTENPO, gintIni処理店舗)
@@ -472,24 +472,24 @@ Partial Public Class frmH0302KG
                             mctrlKey(intI).Text = gintIni店舗.ToString
                             lblTenpoNM.Text = fncGetNM_MyTable(gdtbTENPO, gintIni店舗)
                         End If
-                    Case 6
+                    Case KeyCtrl.仕入先
                         mctrlKey(intI).Text = gudt項目(intI).strNewSet
                         lblSiireNM.Text = ""
                         lblSOUGAKU.Text = ""
-                    Case 7
+                    Case KeyCtrl.ブランド
                         mctrlKey(intI).Text = gudt項目(intI).strNewSet
                         lblBlandNM.Text = ""
-                    Case 9
+                    Case KeyCtrl.担当者
                         mctrlKey(intI).Text = glngIni担当者.ToString
                         lblTantoNM.Text = fncGetNM_MyTable(gdtbTANTO, glngIni担当者)
-                    Case 11, 12
+                    Case KeyCtrl.処理日付, KeyCtrl.伝票日付
                         '処理日,伝票日付 本日設定の否
                         If 0 = fncCheck_CInt(gudt項目(intI).strNewSet) Then
                             mctrlKey(intI).Text = ""
                         Else
                             mctrlKey(intI).Text = Format(Today, "yyyy/MM/dd")
                         End If
-                    Case 10
+                    Case KeyCtrl.掛率
                         ' A stored rate of 0 falls back to the item default; otherwise it is shown
                         ' with two decimals, for example 62.5 becomes "62.50".
                         If 0 = gdec掛率 Then
@@ -510,7 +510,7 @@ Partial Public Class frmH0302KG
     Private Sub subSetFocus_KeyControl()
 
         mblnChk_Cancel = True
-        For intI As Integer = 2 To 14
+        For intI As Integer = KeyCtrl.区分 To KeyCtrl.発注伝番
 
             ' The first item with a focus flag wins. If that control is disabled, focus falls back
             ' to the supplier box, and with no flagged item it goes to item 2.
@@ -518,7 +518,7 @@ Partial Public Class frmH0302KG
                 If mctrlKey(intI).Enabled Then
                     mctrlKey(intI).Focus()
                 Else
-                    mctrlKey(6).Focus()
+                    mctrlKey(KeyCtrl.仕入先).Focus()
                 End If
                 mblnChk_Cancel = False
                 Exit Sub
@@ -526,7 +526,7 @@ Partial Public Class frmH0302KG
 
         Next
 
-        mctrlKey(2).Focus()
+        mctrlKey(KeyCtrl.区分).Focus()
         mblnChk_Cancel = False
 
     End Sub
@@ -540,33 +540,33 @@ Partial Public Class frmH0302KG
 
         ' Item 8 is skipped by the condition. Exit For leaves the counter on the empty item, and
         ' it is used for focus only when a message was set.
-        For intERRSET = 5 To 14
+        For intERRSET = KeyCtrl.店舗 To KeyCtrl.発注伝番
 
-            If intERRSET <> 8 AndAlso
+            If intERRSET <> KeyCtrl.備考 AndAlso
                mctrlKey(intERRSET).Text = "" Then
                 Select Case intERRSET
-                    Case 5
+                    Case KeyCtrl.店舗
                         strMSG = "店舗番号の入力がありません"
                         Exit For
-                    Case 6
+                    Case KeyCtrl.仕入先
                         strMSG = "仕入先の入力がありません"
                         Exit For
-                    Case 7
+                    Case KeyCtrl.ブランド
                         strMSG = "ブランドの入力がありません"
                         Exit For
-                    Case 9
+                    Case KeyCtrl.担当者
                         strMSG = "担当者の入力がありません"
                         Exit For
-                    Case 11
+                    Case KeyCtrl.処理日付
                         strMSG = "処理日の入力がありません"
                         Exit For
-                    Case 12
+                    Case KeyCtrl.伝票日付
                         strMSG = "伝票日付の入力がありません"
                         Exit For
-                    Case 13
+                    Case KeyCtrl.伝票番号
                         strMSG = "伝票番号の入力がありません"
                         Exit For
-                    Case 8, 10
+                    Case KeyCtrl.備考, KeyCtrl.掛率
                         '入力なし可
                     Case Else
                         Exit For
@@ -584,14 +584,14 @@ Partial Public Class frmH0302KG
         '↓ D12 デフォルト項目は、登録データなしの可能性あり
         If "未登録" = fncGetNM_MyTable(gdtbTENPO, CInt(txtTenpo.Text)) Then
             strMSG = "店舗番号の登録がありません"
-            intERRSET = 5
+            intERRSET = KeyCtrl.店舗
 
         End If
 
         If strMSG = "" Then
             If "未登録" = fncGetNM_MyTable(gdtbSIIRE, CInt(txtSiire.Text)) Then
                 strMSG = "仕入先の登録がありません"
-                intERRSET = 6
+                intERRSET = KeyCtrl.仕入先
 
             End If
         End If
@@ -600,14 +600,14 @@ Partial Public Class frmH0302KG
         ' focus goes to the supplier box.
         If 1 = gintJan1Type AndAlso Val(txtSiire.Text) > 999 Then
             strMSG = "仕入先は ３桁 までです"
-            intERRSET = 6
+            intERRSET = KeyCtrl.仕入先
         End If
 
         If strMSG = "" Then
             If "未登録" = fncGetNM_MyTable(gdtbMAKER,
                                            CInt(txtBland.Text)) Then
                 strMSG = "ブランドの登録がありません"
-                intERRSET = 7
+                intERRSET = KeyCtrl.ブランド
             End If
         End If
 
@@ -615,7 +615,7 @@ Partial Public Class frmH0302KG
             If "未登録" = fncGetNM_MyTable(gdtbTANTO,
                                            CInt(txtTanto.Text)) Then
                 strMSG = "担当者番号の登録がありません"
-                intERRSET = 9
+                intERRSET = KeyCtrl.担当者
             End If
         End If
 
@@ -628,7 +628,7 @@ Partial Public Class frmH0302KG
 
         ' A slip number of zero fails with no message; the box is known not to be empty because
         ' item 13 was checked above.
-        If CInt(mctrlKey(13).Text.Trim) = 0 Then
+        If CInt(mctrlKey(KeyCtrl.伝票番号).Text.Trim) = 0 Then
             Return False
         End If
 

@@ -108,7 +108,7 @@ Partial Public Class frmH0302KG
 
             CntFP.mcntFPstrMsg = " F12実行で、この伝票を削除します。"
             CntFP.cntsubFP_Disp(5)
-            CntFP.cntsubFP_Focus(12)
+            CntFP.cntsubFP_Focus(F12_実行)
         End If
 
     End Sub

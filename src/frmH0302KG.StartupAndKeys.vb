@@ -546,21 +546,21 @@ Partial Public Class frmH0302KG
         With mXml画面定義
             ' gudt項目 indexes 2 to 14 each map to one XML field. Index 4 is also read for the print
             ' check box in change mode.
-            .Xml区分 = fncMake1Line(gudt項目(2))
-            .Xml委託仕入 = fncMake1Line(gudt項目(3))
-            .Xml伝票印刷 = fncMake1Line(gudt項目(4))
-            .Xml店舗 = fncMake1Line(gudt項目(5))
-            .Xml仕入先 = fncMake1Line(gudt項目(6))
+            .Xml区分 = fncMake1Line(gudt項目(KeyCtrl.区分))
+            .Xml委託仕入 = fncMake1Line(gudt項目(KeyCtrl.委託仕入))
+            .Xml伝票印刷 = fncMake1Line(gudt項目(KeyCtrl.伝票印刷))
+            .Xml店舗 = fncMake1Line(gudt項目(KeyCtrl.店舗))
+            .Xml仕入先 = fncMake1Line(gudt項目(KeyCtrl.仕入先))
 
-            .Xmlブランド = fncMake1Line(gudt項目(7))
-            .Xml備考 = fncMake1Line(gudt項目(8))
-            .Xml担当者 = fncMake1Line(gudt項目(9))
-            .Xml掛率 = fncMake1Line(gudt項目(10))
-            .Xml処理日付 = fncMake1Line(gudt項目(11))
-            .Xml伝票日付 = fncMake1Line(gudt項目(12))
+            .Xmlブランド = fncMake1Line(gudt項目(KeyCtrl.ブランド))
+            .Xml備考 = fncMake1Line(gudt項目(KeyCtrl.備考))
+            .Xml担当者 = fncMake1Line(gudt項目(KeyCtrl.担当者))
+            .Xml掛率 = fncMake1Line(gudt項目(KeyCtrl.掛率))
+            .Xml処理日付 = fncMake1Line(gudt項目(KeyCtrl.処理日付))
+            .Xml伝票日付 = fncMake1Line(gudt項目(KeyCtrl.伝票日付))
 
-            .Xml伝票番号 = fncMake1Line(gudt項目(13))
-            .Xml発注伝番 = fncMake1Line(gudt項目(14))
+            .Xml伝票番号 = fncMake1Line(gudt項目(KeyCtrl.伝票番号))
+            .Xml発注伝番 = fncMake1Line(gudt項目(KeyCtrl.発注伝番))
 
         End With
 
@@ -600,7 +600,7 @@ Partial Public Class frmH0302KG
                 txtH_Denp.Enabled = False
                 ' In change mode, print is checked only when item 4's new setting is on and the
                 ' check box is visible.
-                chkPrint.Checked = gudt項目(4).strNewSet And chkPrint.Visible
+                chkPrint.Checked = gudt項目(KeyCtrl.伝票印刷).strNewSet And chkPrint.Visible
 
             Case 処理Mode.削除
                 '削除データイメージ
@@ -633,7 +633,7 @@ Partial Public Class frmH0302KG
                 mblnFkeyUse(F13_送信) = False
                 mblnFkeyUse(F17_設定) = False
             Case 処理Mode.変更, 処理Mode.削除
-                mblnFkeyUse(1) = False
+                mblnFkeyUse(F1_終了) = False
                 mblnFkeyUse(F3_初期化) = True
                 mblnFkeyUse(F5_直前) = False
                 mblnFkeyUse(F6_クリア) = False

@@ -21,7 +21,7 @@ Public Class frmH0302KG_設定
         For Each strCol As String In {"項目名", "レベル", "初期化", "TAB順", "TABSTOP", "フォーカス", "初期値", "ガイド"}
             dgv項目.Columns.Add(strCol, strCol)
         Next
-        For intI As Integer = 2 To 14
+        For intI As Integer = KeyCtrl.区分 To KeyCtrl.発注伝番
             With gudt項目(intI)
                 dgv項目.Rows.Add(.strName, .intLevel, .intInit, .intIndex, .intTabStop, .intFocus, .strNewSet, .strMemo1)
             End With
@@ -32,8 +32,8 @@ Public Class frmH0302KG_設定
 
     Private Sub btnYes_Click(sender As Object, e As EventArgs) Handles btnYes.Click
         dgv項目.EndEdit()
-        For intI As Integer = 2 To 14
-            Dim cells = dgv項目.Rows(intI - 2).Cells
+        For intI As Integer = KeyCtrl.区分 To KeyCtrl.発注伝番
+            Dim cells = dgv項目.Rows(intI - KeyCtrl.区分).Cells
             With gudt項目(intI)
                 .strName = "" & cells(0).Value
                 .intLevel = fncCheck_CInt("" & cells(1).Value)
