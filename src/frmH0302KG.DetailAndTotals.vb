@@ -141,7 +141,6 @@ Partial Public Class frmH0302KG
     '    -1            エラー
     Public Function fncCell_HINBAN(strHINBAN As String, ByRef data As DetailModel) As Integer
         Dim strMsg As String = ""
-        Dim intSIRTAX As Integer
         '全角文字チェック
         If fncCheck_2ByteStr(strHINBAN) Then
             strMsg = "全角文字は使用出来ません。"
@@ -482,11 +481,10 @@ Partial Public Class frmH0302KG
         For Each rowMeisai In DataSource.AsEnumerable
 
             Dim data As DetailModel
-            Dim main As clsSITZ.ClsSITZ.Data_M
 
             subDisp_MrsGrid(rowMeisai)
 
-            data = DirectCast(rowMeisai(ColumnNameHelper.DetailModel), H0302KG.DetailModel)
+            data = DirectCast(rowMeisai(ColumnNameHelper.DetailModel), DetailModel)
             data.IsCalled = True
             ' After the loop this holds the line number of the last loaded row.
             gintLastMGYO = data.Main.intMGyo 'UPD 2009.08.02 'UPD 2008.10.06
@@ -572,7 +570,7 @@ Partial Public Class frmH0302KG
         Dim decT売上額K As Decimal
         Dim decUKEI As Decimal
         Dim decUKEIK As Decimal
-        Dim decTAXKOMI = CDec(0)
+        Dim decTAXKOMI As Decimal
 
         Dim decTmp As Decimal
 
@@ -681,8 +679,8 @@ Partial Public Class frmH0302KG
         gudtGoukei.decTUKEI = decUKEI
         gudtGoukei.decTUKEIS = decUKEIK
         gudtGoukei.decTUKEIN = decTAXKOMI1
-        gudtGoukei.decNEBIKI = CDec(0)
-        gudtGoukei.decSORYO = CDec(0)
+        gudtGoukei.decNEBIKI = 0
+        gudtGoukei.decSORYO = 0
         ' The stored tax is read back from txtTAX, which may have been typed by hand, not taken
         ' from decCalcTax.
         gudtGoukei.decTAXKIN = fncCheck_CLng(txtTAX.Text)
@@ -690,7 +688,7 @@ Partial Public Class frmH0302KG
         gudtGoukei.decTKKEIS = gudtGoukei.decTDKEIS
         gudtGoukei.decTKKEIN = gudtGoukei.decTDKEIN
         gudtGoukei.decSZEI_TAISYO_K = gudtGoukei.decSZEI_TAISYO_D
-        gudtGoukei.decTPKEIN = CDec(0)
+        gudtGoukei.decTPKEIN = 0
 
         gudtGoukei.decTAXKKIN = gudtGoukei.decTAXKIN
 

@@ -697,7 +697,7 @@ Partial Public Class frmH0302KG
             .intFocus = CInt(strData(5))       '最大値
             ' Fields 6 and 7 are trimmed on both sides, but field 8 only at the end.
             .strNewSet = strData(6).Trim     '使用禁止文字
-            .strMemo1 = strData(7).Trim.TrimEnd()
+            .strMemo1 = strData(7).Trim
             .strMemo2 = strData(8).TrimEnd()     'Key-F4(Z0040MSTに設定ありの場合使用可)
         End With
 

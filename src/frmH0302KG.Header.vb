@@ -118,7 +118,6 @@ Partial Public Class frmH0302KG
 
         '** 最終入力番号 ***
         Const cSAISYUU As Integer = 0
-        Dim strMSG As String = ""
 
         Select Case e.KeyCode
 
@@ -334,8 +333,6 @@ Partial Public Class frmH0302KG
     Private Function fncGetSiireInfo(ByVal intSiire As Integer) As Boolean
 
         Dim blnRet As Boolean = False
-        Dim strMsg As String = ""
-        Dim strSQL As String = ""
 
         ' The lookup takes a one-element array keyed by company and supplier code, and the result
         ' is read back from element 0.

@@ -309,7 +309,6 @@ Partial Public Class frmH0302KG
     ''' <remarks></remarks>
     Private Function fncGetDenpCount(ByVal blnFullKey As Boolean) As Integer
         Dim intKUBN As Integer = cboKUBUN.SelectedIndex + 1
-        Dim intSDATE As Integer = fncCheck_CInt(txtSDate.Text)
         Dim intDDATE As Integer = fncCheck_CInt(txtDDate.Text)
         If intKUBN > 2 Then intKUBN = intKUBN + 8
 
@@ -498,16 +497,15 @@ Partial Public Class frmH0302KG
     ''' <remarks></remarks>
     Private Function fncToMeisaiFromObjHacy(ByVal objHACY As IEnumerable(Of Hacyu), ByVal dt As DataTable) As Integer
         ' Key　ケースで分ける
-        Dim qHACY = From hc In objHACY.Skip(1)
         Dim CntRow As Integer = 0
 
         ' One grid row is built per order line number (intMGYO); the first item of each group
         ' supplies the shared line data, and every item fills one size slot.
-        For Each hg As IGrouping(Of Long, Hacyu) In qHACY.GroupBy(Function(h) h.Grup)
+        For Each hg As IGrouping(Of Long, Hacyu) In objHACY.Skip(1).GroupBy(Function(h) h.Grup)
             Dim meis As New DetailModel()
 
             Dim Key = hg.First.K
-            Dim m = (hg.First.M)
+            Dim m = hg.First.M
 
             ' Only groups whose size pattern is 700 or more make a row; the 700 is taken off,
             ' so 703 becomes 3. Groups below 700 add nothing.

@@ -83,7 +83,7 @@ Partial Public Class frmH0302KG
                         .decSIKOSU = 0                                  ' 仕入時の書き込みのため
                         .intSIDENP = 0                                  ' 仕入時の書き込みのため
                         .intH_Gyo = 0
-                        .decH_KOSU = CDec(0)
+                        .decH_KOSU = 0
                         .intSIZEPAT = grw.intSIZEPAT
                         .intMPOS = intSubGyo
                     End With
@@ -106,11 +106,8 @@ Partial Public Class frmH0302KG
 
     '|-ｸﾞﾘｯﾄﾞ形式伝票情報を変換（画面項目 --> 仕入ワーク）========================================
     Private Function fncMake仕入Data(ByVal enmMode As 処理Mode) As Integer
-        Dim intREC As Integer = 0
-        Dim intJANflag As Integer
         Dim intKBN As Integer
 
-        intJANflag = 0       ' JANフラグクリア
         ' Combo indexes 0 and 1 give kinds 1 and 2. Higher entries are shifted by 8, so index 2
         ' becomes kind 11.
         intKBN = cboKUBUN.SelectedIndex + 1
@@ -146,12 +143,8 @@ Partial Public Class frmH0302KG
     End Function
 
     Private Function fncToObjSITZfromMeisai() As Integer
-        Dim intSIZE As Integer
-        Dim intSIZE2 As Integer
         Dim intGyo As Integer = 0
-        Dim strSQL As String = ""
         Dim udt As clsSITZ.ClsSITZ.Data_M
-        Dim blnSameflg As Boolean
 
         Dim intMGyo As Integer = 0
         Dim udtList = New List(Of clsSITZ.ClsSITZ.Data_M)
@@ -180,24 +173,23 @@ Partial Public Class frmH0302KG
             End If
 
 
-            blnSameflg = False
             For Each idx As Integer In SubGyoIndex()
 
                 ' A slot with zero quantity is still written when it has a saved line number, so a
                 ' cleared quantity is updated to zero.
-                If dataMrs((idx)).decKOSU <> 0 OrElse dataMrs((idx)).intGYO <> 0 Then
+                If dataMrs(idx).decKOSU <> 0 OrElse dataMrs(idx).intGYO <> 0 Then
                     ' Line numbers run across all grid rows, not per row.
                     intGyo += 1
 
                     udt = New clsSITZ.ClsSITZ.Data_M
 
                     '仕入の情報オブジェクト(ClsSITZ.Data_M)にセット
-                    SetSitzField1(intGyo, dataMrs.Main, dataMrs((idx)), udt)
+                    SetSitzField1(intGyo, dataMrs.Main, dataMrs(idx), udt)
 
                     '仕入の情報オブジェクト(ClsSITZ.Data_M)の受発注情報セクションに発注の情報をセット
-                    SetUpdateHacyuInfo(dataMrs.Main, dataMrs((idx)), udt)
+                    SetUpdateHacyuInfo(dataMrs.Main, dataMrs(idx), udt)
 
-                    SetSitzField2(dataMrs.Main, dataMrs((idx)), idx, udt)
+                    SetSitzField2(dataMrs.Main, dataMrs(idx), idx, udt)
 
                     udt.strNAME = TrimCrLf(dataMrs.Main.strNAME)
 
@@ -209,7 +201,7 @@ Partial Public Class frmH0302KG
                     udt.decTEIKA = dataMrs.Main.decUKINS
                     udt.intHINBAN_Flag = 0
                     udt.intJAN_Flag = 0
-                    udt.lngJAN = dataMrs((idx)).lngJAN
+                    udt.lngJAN = dataMrs(idx).lngJAN
 
                     ' Codes are looked up in this order: an earlier line of this slip with the
                     ' same part number, colour, size and prices, then the product master, then a
@@ -270,7 +262,7 @@ Partial Public Class frmH0302KG
                         udt.decZUKEI_Old = 0
                     Else
                         udt.lngJan_Old = udt.lngJAN
-                        udt.decZKOSU_Old = dataMrs((idx)).decNowSIIRE
+                        udt.decZKOSU_Old = dataMrs(idx).decNowSIIRE
                         ' Old totals are the loaded unit price times the loaded quantity, for
                         ' example 800 x 5 = 4000.
                         udt.decZDKEI_Old = (dataMrs.Main.decZDKEI_Old * udt.decZKOSU_Old)

@@ -1,6 +1,5 @@
 Imports System.Drawing.Text
 Imports GrapeCity.Win.MultiRow
-Imports GrapeCity.ActiveReports
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmH0302KG
     Inherits System.Windows.Forms.Form
