@@ -776,8 +776,8 @@ Public Class DetailControl
     Private Sub MoveCell(sender As Object, e As KeyEventArgs)
         Dim currentBox = TryCast(sender, TextBox)
         ' A sender that is not in either list, or is not a TextBox, is ignored.
-        Dim box = If(firstLine.Contains(currentBox), firstLine, If(secondLine.Contains(currentBox), secondLine, Nothing))
-        If box Is Nothing Then
+        Dim boxes = If(firstLine.Contains(currentBox), firstLine, If(secondLine.Contains(currentBox), secondLine, Nothing))
+        If boxes Is Nothing Then
             Return
         End If
         ' Up and down use fixed pairs between the two rows. A key with no pair is left to the box.
@@ -824,7 +824,7 @@ Public Class DetailControl
             End Select
         ElseIf e.KeyCode = Keys.Right AndAlso currentBox.SelectionStart = currentBox.Text.Length Then
 
-            For Each tb In box.SkipWhile(Function(t) Not t Is currentBox).Skip(1)
+            For Each tb In boxes.SkipWhile(Function(t) Not t Is currentBox).Skip(1)
                 If tb.Enabled AndAlso Not (tb.ReadOnly) Then
                     tb.Focus()
                     e.Handled = True
@@ -833,7 +833,7 @@ Public Class DetailControl
             Next
         ElseIf e.KeyCode = Keys.Left AndAlso currentBox.SelectionStart = 0 AndAlso currentBox.SelectionLength = 0 Then
 
-            For Each tb In box.TakeWhile(Function(t) Not t Is currentBox).Reverse
+            For Each tb In boxes.TakeWhile(Function(t) Not t Is currentBox).Reverse
                 If tb.Enabled AndAlso Not (tb.ReadOnly) Then
                     tb.Focus()
                     e.Handled = True

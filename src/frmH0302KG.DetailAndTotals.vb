@@ -162,27 +162,27 @@ Partial Public Class frmH0302KG
             Hacy.mudtKey.intSIIRE = fncCheck_CInt(txtSiire.Text)
             If Hacy.FncFindHinban(strHINBAN) Then
                 Dim dt = CreateDataTable()
-                Dim x = Hacy.mudtM.Select(AddressOf ToMeisai)
+                Dim objHacyu = Hacy.mudtM.Select(AddressOf ToMeisai)
 
-                If fncToMeisaiFromObjHacy(x, dt) > 0 Then
+                If fncToMeisaiFromObjHacy(objHacyu, dt) > 0 Then
                     Dim LINENO = fncCheck_CInt(txtH_Denp.Text)
 
-                    Dim data2 = From mrow In dt.AsEnumerable
+                    Dim hacyuData = From mrow In dt.AsEnumerable
                                 Select DirectCast(mrow(ColumnNameHelper.DetailModel), DetailModel)
 
                     ' A positive order number in txtH_Denp narrows the choice to lines with that
                     ' line number.
                     If LINENO > 0 Then
-                        data2 = data2.Where(Function(md) md.Main.intLINNO = LINENO)
+                        hacyuData = hacyuData.Where(Function(md) md.Main.intLINNO = LINENO)
                     End If
 
-                    If data2.Count > 0 Then
+                    If hacyuData.Count > 0 Then
                         Dim 選んだデータ As DetailModel = Nothing
                         Dim dlg = New frmDENP
                         dlg.Tenpo = Hacy.mudtKey.intTENPO
                         dlg.Siire = Hacy.mudtKey.intSIIRE
                         dlg.Hinban = strHINBAN
-                        dlg.DataSource = data2
+                        dlg.DataSource = hacyuData
 
                         If dlg.ShowDialog() = DialogResult.OK Then
                             選んだデータ = dlg.SelectedData
@@ -705,10 +705,10 @@ Partial Public Class frmH0302KG
 
     Private Sub subTotal_ALL()
         Dim intTAX As Integer
-        Dim intTmp1 As Integer
+        Dim intTDkei As Integer
         Dim intGoukei As Integer
 
-        intTmp1 = 0
+        intTDkei = 0
         intTAX = 0
         'ADD START 2010/03/02 金額が表示されていない時は0を設定
         With Me
@@ -716,10 +716,10 @@ Partial Public Class frmH0302KG
             ' tax.
             If .lblTDkei.Text = "" Then .lblTDkei.Text = "0"
             If .txtTAX.Text = "" Then .txtTAX.Text = "0"
-            intTmp1 = fncCheck_CInt(.lblTDkei.Text)
+            intTDkei = fncCheck_CInt(.lblTDkei.Text)
             intTAX = fncCheck_CInt(.txtTAX.Text)
 
-            intGoukei = intTmp1 + intTAX
+            intGoukei = intTDkei + intTAX
             ' The grand total is always kept in mint総合計額, even when it is not shown.
             If gblnUse Or genmMode <> 処理Mode.新規 Then   'UPD 2010/03/21
                 .txtGoukei.Text = Format(intGoukei, "#,##0")    '総合計

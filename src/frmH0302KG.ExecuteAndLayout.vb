@@ -33,12 +33,12 @@ Partial Public Class frmH0302KG
         Dim lngret As Integer
         Dim strMsg As String = ""
         Dim strBack As String = ""
-        Dim i As Integer
+        Dim int伝票合計額 As Integer
         Dim intRet As DialogResult
 
         ' The entered slip total is converted here, before any check, and is used only in the
         ' total comparison below.
-        i = fncCheck_CInt(txtGoukei.Text)
+        int伝票合計額 = fncCheck_CInt(txtGoukei.Text)
         ' This flag is set before the checks, so it stays True even when a check below returns
         ' early.
         mblnDoubleAction = True
@@ -86,7 +86,7 @@ Partial Public Class frmH0302KG
 
         '伝票合計額と計算額の一致確認
         If gintIni合計検証 <> 0 Then
-            If i <> mint総合計額 Then
+            If int伝票合計額 <> mint総合計額 Then
                 strMsg = "伝票合計額が計算額と異なります。" & vbCrLf & "      処理を中止します。"
                 MessageBox.Show(strMsg, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 txtGoukei.Focus()

@@ -61,7 +61,7 @@ Partial Class frmH0302KG
         Me.DetailHeader1 = New H0302KG.DetailHeader
         Me.DetailControl1 = New H0302KG.DetailControl
         Me.mrsMeisai = New GrapeCity.Win.MultiRow.GcMultiRow
-        Me.Template_H0302YA1 = New H0302KG.Template_H0302KG
+        Me.Template_H0302KG1 = New H0302KG.Template_H0302KG
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
         Me.pnlKey.SuspendLayout()
@@ -1049,7 +1049,7 @@ Partial Class frmH0302KG
         Me.mrsMeisai.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.mrsMeisai.Size = New System.Drawing.Size(1012, 244)
         Me.mrsMeisai.TabIndex = 14
-        Me.mrsMeisai.Template = Me.Template_H0302YA1
+        Me.mrsMeisai.Template = Me.Template_H0302KG1
         Me.mrsMeisai.Text = "GcMultiRow1"
         Me.mrsMeisai.ViewMode = GrapeCity.Win.MultiRow.ViewMode.ListBox
         '

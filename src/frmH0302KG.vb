@@ -10,7 +10,7 @@ Partial Public Class frmH0302KG
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents lblPanel As System.Windows.Forms.Label
     Friend WithEvents mrsMeisai As GrapeCity.Win.MultiRow.GcMultiRow
-    Friend WithEvents Template_H0302YA1 As Template_H0302KG
+    Friend WithEvents Template_H0302KG1 As Template_H0302KG
     Friend WithEvents DetailControl1 As DetailControl
     Friend WithEvents DetailHeader1 As DetailHeader
     Friend WithEvents Label2 As System.Windows.Forms.Label
