@@ -1,8 +1,8 @@
 Imports System.IO
 Imports H0302KG
 
-''' <summary>J2-J5: a new purchase slip: header, detail lines, grid, save with F12.</summary>
-Public Class J02J05NewSlipTests
+''' <summary>A new purchase slip: header, detail lines, grid, save with F12.</summary>
+Public Class NewSlipTests
 
     Private Shared Function T(ui As Ui, name As String) As NnsTextBox.NnsTextBox
         Return ui.C(Of NnsTextBox.NnsTextBox)(name)

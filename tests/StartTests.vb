@@ -1,7 +1,7 @@
 Imports H0302KG
 
-''' <summary>J1: the program starts on the database and opens in new-entry mode.</summary>
-Public Class J01StartTests
+''' <summary>The program starts on the database and opens in new-entry mode.</summary>
+Public Class StartTests
 
     <Fact>
     Public Sub Start_ShowsStoreStaffCombosAndKeys()

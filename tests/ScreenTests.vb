@@ -2,8 +2,8 @@ Imports System.IO
 Imports System.Xml.Serialization
 Imports H0302KG
 
-''' <summary>J10 staff change (F13), J11 screen settings (F17), J12 the screen keys (F3, F6, F1, Shift, Enter, arrows).</summary>
-Public Class J10J12ScreenTests
+''' <summary>Staff change (F13), screen settings (F17) and the screen keys (F3, F6, F1, Shift, Enter, arrows).</summary>
+Public Class ScreenTests
 
     ''' <summary>The master search picks the row of a code.</summary>
     Private Shared Sub PickCode(ByVal f As Form, ByVal cd As Integer)

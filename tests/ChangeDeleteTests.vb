@@ -1,7 +1,7 @@
 Imports H0302KG
 
-''' <summary>J7 and J8: a saved slip is loaded in change mode (F7) or delete mode (F8) and F12 updates or deletes it.</summary>
-Public Class J07J08ChangeDeleteTests
+''' <summary>A saved slip is loaded in change mode (F7) or delete mode (F8) and F12 updates or deletes it.</summary>
+Public Class ChangeDeleteTests
 
     Private Shared Function T(ui As Ui, name As String) As NnsTextBox.NnsTextBox
         Return ui.C(Of NnsTextBox.NnsTextBox)(name)

@@ -1,8 +1,8 @@
 Imports GrapeCity.Win.MultiRow
 Imports H0302KG
 
-''' <summary>J6: an order slip (HACY) taken into a new purchase slip, and the order lines updated on save.</summary>
-Public Class J06OrderTests
+''' <summary>An order slip (HACY) taken into a new purchase slip, and the order lines updated on save.</summary>
+Public Class OrderTests
 
     Private Shared Function Grid(ByVal ui As Ui) As DataTable
         Return CType(ui.C(Of GcMultiRow)("mrsMeisai").DataSource, DataTable)

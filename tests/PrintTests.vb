@@ -1,8 +1,8 @@
 Imports System.IO
 Imports H0302KG
 
-''' <summary>J9: F9 prints the store's unprinted slips (new mode) or the slip shown (change mode) on the PDF printer.</summary>
-Public Class J09PrintTests
+''' <summary>F9 prints the store's unprinted slips (new mode) or the slip shown (change mode) on the PDF printer.</summary>
+Public Class PrintTests
 
     ''' <summary>Where the CUPS PDF printer puts its files.</summary>
     Private Shared ReadOnly PdfFolder As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "PDF")
@@ -28,12 +28,17 @@ Public Class J09PrintTests
         Return Ui.Scalar($"select PRTFLG from SITZ_T where KAISYA = 1 and DENP = {denp}")
     End Function
 
-    ''' <summary>Waits for the printer's next finished PDF (written after t) and returns its number of pages.</summary>
-    Private Shared Function PdfPages(ByVal t As Date) As Integer
+    ''' <summary>The PDFs the printer has written so far.</summary>
+    Private Shared Function PdfNames() As String()
+        Return If(Directory.Exists(PdfFolder), Directory.GetFiles(PdfFolder, "*.pdf"), {})
+    End Function
+
+    ''' <summary>Waits for the printer's next finished PDF (one not in before) and returns its number of pages.</summary>
+    Private Shared Function PdfPages(ByVal before As String()) As Integer
         Dim pdf As String = Nothing
         Ui.Pump(Function()
                     Dim f = If(Directory.Exists(PdfFolder), New DirectoryInfo(PdfFolder).GetFiles("*.pdf").
-                               Where(Function(x) x.LastWriteTime >= t).OrderBy(Function(x) x.LastWriteTime).FirstOrDefault, Nothing)
+                               Where(Function(x) Not before.Contains(x.FullName)).OrderBy(Function(x) x.LastWriteTime).FirstOrDefault, Nothing)
                     If f Is Nothing Then Return False
                     pdf = File.ReadAllText(f.FullName, Text.Encoding.GetEncoding(28591))
                     Return pdf.TrimEnd.EndsWith("%%EOF")
@@ -47,14 +52,14 @@ Public Class J09PrintTests
             AddSlip(1, 1, 9001, {2, 3})
             AddSlip(2, 1, 9002, {1})
             AddSlip(3, 2, 9003, {4})
-            Dim t = Date.Now.AddSeconds(-1)
+            Dim before = PdfNames()
 
             ui.Press(9)
             Assert.Empty(ui.Messages)
             Assert.Equal("1", PrtFlg(9001))
             Assert.Equal("1", PrtFlg(9002))
             Assert.Equal("0", PrtFlg(9003))          ' another store's slip is not printed
-            Assert.Equal(2, PdfPages(t))            ' one page a slip
+            Assert.Equal(2, PdfPages(before))            ' one page a slip
 
             ui.Press(9)
             Assert.Equal("印刷する伝票がありません。", ui.Messages.Single)
@@ -78,12 +83,12 @@ Public Class J09PrintTests
                 End Sub
             ui.Press(11)
             Assert.Equal("9002", ui.C(Of Control)("txtDenp").Text)
-            Dim t = Date.Now.AddSeconds(-1)
+            Dim before = PdfNames()
             ui.Press(9)
             Assert.Single(ui.Messages)
             Assert.Equal("0", PrtFlg(9002))          ' change mode prints without marking
             Assert.Equal("0", PrtFlg(9001))
-            Assert.Equal(1, PdfPages(t))
+            Assert.Equal(1, PdfPages(before))
         End Using
     End Sub
 End Class
